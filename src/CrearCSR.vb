@@ -29,8 +29,8 @@ Public Class CrearCSR
             Dim msg As Integer
             Dim Comando As String
             Dim rutaguardar As String = txtRutaArchivos.Text
-            Dim archivocsr As String = rutaguardar & "\" & txtNombreComun.Text & ".csr"
-            Dim archivokey As String = rutaguardar & "\" & txtNombreComun.Text & ".key"
+            Dim archivocsr As String = rutaguardar & IO.Path.DirectorySeparatorChar & txtNombreComun.Text & ".csr"
+            Dim archivokey As String = rutaguardar & IO.Path.DirectorySeparatorChar & txtNombreComun.Text & ".key"
             ' Both files are removed after confirmation so that stale files cannot make the checks
             ' after generation pass.
             If (IO.File.Exists(archivokey) Or IO.File.Exists(archivocsr) = True) Then
@@ -76,7 +76,7 @@ Public Class CrearCSR
         If usarConfiguracion Then
             ' rutaactual is captured in CrearCSR_Load, so openssl.cnf is looked up in the folder
             ' that was current at startup.
-            inicio.EnvironmentVariables("OPENSSL_CONF") = rutaactual & "\openssl.cnf"
+            inicio.EnvironmentVariables("OPENSSL_CONF") = rutaactual & IO.Path.DirectorySeparatorChar & "openssl.cnf"
         End If
         Try
             Return Process.Start(inicio)

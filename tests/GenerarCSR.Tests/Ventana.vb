@@ -36,6 +36,17 @@ Friend Module Ventana
         Return mensajes
     End Function
 
+    ''' <summary>Fills the six subject fields and the folder of the left half.</summary>
+    Sub Llenar(formulario As CrearCSR, carpeta As String)
+        formulario.txtPais.Text = "CO"
+        formulario.txtDepartamento.Text = "Antioquia"
+        formulario.txtCiudad.Text = "Medellin"
+        formulario.txtEmpresa.Text = "Empresa Ejemplo"
+        formulario.txtArea.Text = "Sistemas"
+        formulario.txtNombreComun.Text = "www.ejemplo.co"
+        formulario.txtRutaArchivos.Text = carpeta
+    End Sub
+
     Function CarpetaNueva() As String
         Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
     End Function
