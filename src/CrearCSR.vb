@@ -134,7 +134,7 @@ Public Class CrearCSR
             buscar = InStr(token, "CN=", CompareMethod.Binary) Or InStr(token, "CN =", CompareMethod.Binary)
             If buscar <> 0 Then
                 Dim tknCN As String() = token.Split("="c)
-                cncert = tknCN(1)
+                cncert = tknCN(1).Trim()
                 FriendlyName = cncert
             End If
         Next
@@ -210,12 +210,12 @@ Public Class CrearCSR
             Dim archivofin As String
             'Lo guarda en PFX. No valida la ruta donde lo va a guardar
             Dim nombrep12 As String = "Certificado.pfx"
-            Dim rutaenDoc = txtGuardarEn.Text & "\" & nombrep12
+            Dim rutaenDoc = txtGuardarEn.Text & IO.Path.DirectorySeparatorChar & nombrep12
             ' Deleting first means the check after the export reflects only this run.
             If File.Exists(rutaenDoc) Then
                 File.Delete(rutaenDoc)
             End If
-            archivofin = txtGuardarEn.Text & "\" & nombrep12
+            archivofin = txtGuardarEn.Text & IO.Path.DirectorySeparatorChar & nombrep12
 
             Dim comandopfx As String
             ' FriendlyName is set only by btnAbrirPEM, so it is empty when no PEM was chosen

@@ -12,4 +12,11 @@ Public Class VentanaTests
             Assert.Equal(escritorio, formulario.txtGuardarEn.Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub SalirCierraLaVentana()
+        Dim formulario As CrearCSR = Ventana.Abrir()
+        formulario.btnSalir.PerformClick()
+        Assert.True(formulario.IsDisposed)
+    End Sub
 End Class
