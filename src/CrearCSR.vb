@@ -42,11 +42,15 @@ Public Class CrearCSR
                 IO.File.Delete(archivocsr)
             End If
 
-            Comando = "req -new -newkey rsa:2048 -nodes -out " & Chr(34) & archivocsr & Chr(34) & " -keyout " & Chr(34) & archivokey & Chr(34) & " -subj " & Chr(34) & "/C=" & Me.txtPais.Text & "/ST=" & Me.txtDepartamento.Text & "/L=" & Me.txtCiudad.Text & "/O=" & Me.txtEmpresa.Text & "/OU=" & Me.txtArea.Text & "/CN=" & Me.txtNombreComun.Text & Chr(34)
-            EjecutarOpenSSL(Comando, True, False)
-            ' The process is not awaited; this pause is the only wait before the existence checks
-            ' below.
-            Threading.Thread.Sleep(3000)
+            Comando = "req -new -utf8 -newkey rsa:2048 -nodes -out " & Chr(34) & archivocsr & Chr(34) & " -keyout " & Chr(34) & archivokey & Chr(34) & " -subj " & Chr(34) & "/C=" & Me.txtPais.Text & "/ST=" & Me.txtDepartamento.Text & "/L=" & Me.txtCiudad.Text & "/O=" & Me.txtEmpresa.Text & "/OU=" & Me.txtArea.Text & "/CN=" & Me.txtNombreComun.Text & Chr(34)
+            ' The existence checks below run once openssl has exited.
+            Using proceso As Process = EjecutarOpenSSL(Comando, True, False)
+                If proceso Is Nothing Then
+                    MsgBox("No se pudo ejecutar OpenSSL. Por favor contacte al Administrador.")
+                    Exit Sub
+                End If
+                proceso.WaitForExit()
+            End Using
 
             If File.Exists(archivokey) Then
                 If File.Exists(archivocsr) Then
@@ -73,6 +77,7 @@ Public Class CrearCSR
         inicio.UseShellExecute = False
         inicio.CreateNoWindow = True
         inicio.RedirectStandardOutput = leerSalida
+        inicio.StandardOutputEncoding = If(leerSalida, System.Text.Encoding.UTF8, Nothing)
         If usarConfiguracion Then
             ' rutaactual is captured in CrearCSR_Load, so openssl.cnf is looked up in the folder
             ' that was current at startup.
@@ -104,13 +109,14 @@ Public Class CrearCSR
             txtRutaPEM.Text = abrirArchivo.FileName
         End If
 
-        Dim obtienecn As String = "x509 -noout -in " & Chr(34) & txtRutaPEM.Text & Chr(34) & " -subject"
+        Dim obtienecn As String = "x509 -noout -in " & Chr(34) & txtRutaPEM.Text & Chr(34) & " -subject -nameopt utf8"
 
         Try
-            Dim proceso As Process = EjecutarOpenSSL(obtienecn, True, True)
-            ' ReadToEnd returns only after openssl closes its output. An unstarted process leaves
-            ' the temp file empty, so no CN is found.
-            File.WriteAllText(archivotemp, If(proceso Is Nothing, "", proceso.StandardOutput.ReadToEnd()))
+            Using proceso As Process = EjecutarOpenSSL(obtienecn, True, True)
+                ' ReadToEnd returns only after openssl closes its output. An unstarted process leaves
+                ' the temp file empty, so no CN is found.
+                File.WriteAllText(archivotemp, If(proceso Is Nothing, "", proceso.StandardOutput.ReadToEnd()))
+            End Using
             Threading.Thread.Sleep(3000)
         Catch ex As Exception
             MsgBox("Error " & ex.Message)
@@ -223,9 +229,12 @@ Public Class CrearCSR
             comandopfx = "pkcs12 -export -in " & Chr(34) & fic & Chr(34) & " -inkey " & Chr(34) & txtRutaKey.Text & Chr(34) & " -name " & Chr(34) & FriendlyName & Chr(34) & " -out " & Chr(34) & rutaenDoc & Chr(34) & " -password " & Chr(34) & "pass:" & txtClavePEM.Text & Chr(34)
 
             Try
-                ' No OPENSSL_CONF is set for the export.
-                EjecutarOpenSSL(comandopfx, False, False)
-                Threading.Thread.Sleep(3000)
+                ' No OPENSSL_CONF is set for the export. The check below runs once openssl has exited.
+                Using proceso As Process = EjecutarOpenSSL(comandopfx, False, False)
+                    If proceso IsNot Nothing Then
+                        proceso.WaitForExit()
+                    End If
+                End Using
             Catch ex As Exception
                 MsgBox("Error" & ex.Message)
                 Exit Sub

@@ -9,7 +9,7 @@ Public Class CsrTests
             Dim mensajes As List(Of String) = Ventana.Pulsar(formulario.cmdGenerar)
             Assert.True(File.Exists(Path.Combine(carpeta, "www.ejemplo.co.key")))
             Dim asunto As String = Ventana.Openssl("req -noout -subject -in """ & Path.Combine(carpeta, "www.ejemplo.co.csr") & """")
-            Assert.Contains("C = CO, ST = Antioquia, L = Medellin, O = Empresa Ejemplo, OU = Sistemas, CN = www.ejemplo.co", asunto)
+            Assert.Contains("C = CO, ST = Antioquia, L = Medell\C3\ADn, O = Empresa Ejemplo, OU = Sistemas, CN = www.ejemplo.co", asunto)
             Assert.StartsWith("La llave privada y el archivo CSR fueron creados exitosamente", Assert.Single(mensajes))
         End Using
     End Sub

@@ -5,13 +5,14 @@ Public Class PfxTests
     Public Sub GenerarPfxJuntaLlaveCertificadoYCadenaConElCnComoNombre()
         Dim carpeta As String = Ventana.CarpetaNueva()
         Dim destino As String = Ventana.CarpetaNueva()
-        Dim llave As String = Path.Combine(carpeta, "www.ejemplo.co.key")
-        Dim certificado As String = Path.Combine(carpeta, "www.ejemplo.co.pem")
+        Dim llave As String = Path.Combine(carpeta, "José Peña.key")
+        Dim certificado As String = Path.Combine(carpeta, "José Peña.pem")
         Using formulario As CrearCSR = Ventana.Abrir()
             Ventana.Llenar(formulario, carpeta)
+            formulario.txtNombreComun.Text = "José Peña"
             Ventana.Pulsar(formulario.cmdGenerar)
             ' The test stands for the authority that issues the certificate.
-            Ventana.Openssl("x509 -req -days 30 -in """ & Path.Combine(carpeta, "www.ejemplo.co.csr") & """ -signkey """ & llave & """ -out """ & certificado & """")
+            Ventana.Openssl("x509 -req -days 30 -in """ & Path.Combine(carpeta, "José Peña.csr") & """ -signkey """ & llave & """ -out """ & certificado & """")
 
             formulario.txtRutaPEM.Text = certificado
             Ventana.Pulsar(formulario.btnAbrirPEM)
@@ -24,7 +25,7 @@ Public Class PfxTests
             Assert.Equal("El certificado se creó y se movió a la carpeta seleccionada.", Assert.Single(mensajes))
             Dim contenido As String = Ventana.Openssl("pkcs12 -info -nokeys -passin pass:clave1 -in """ & Path.Combine(destino, "Certificado.pfx") & """")
             Assert.Equal(3, contenido.Split({"-----BEGIN CERTIFICATE-----"}, StringSplitOptions.None).Length - 1)
-            Assert.Contains("friendlyName: www.ejemplo.co" & vbLf, contenido)
+            Assert.Contains("friendlyName: José Peña" & vbLf, contenido)
             Assert.Contains("CN = Certificadora Ejemplo S.A. Clase II", contenido)
             Assert.Contains("CN = Certificadora Ejemplo S.A. Raiz", contenido)
         End Using

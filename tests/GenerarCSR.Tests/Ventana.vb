@@ -40,7 +40,7 @@ Friend Module Ventana
     Sub Llenar(formulario As CrearCSR, carpeta As String)
         formulario.txtPais.Text = "CO"
         formulario.txtDepartamento.Text = "Antioquia"
-        formulario.txtCiudad.Text = "Medellin"
+        formulario.txtCiudad.Text = "Medellín"
         formulario.txtEmpresa.Text = "Empresa Ejemplo"
         formulario.txtArea.Text = "Sistemas"
         formulario.txtNombreComun.Text = "www.ejemplo.co"
@@ -51,9 +51,9 @@ Friend Module Ventana
         Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
     End Function
 
-    ''' <summary>Runs the real openssl and returns what it printed.</summary>
+    ''' <summary>Runs the real openssl and returns what it printed; a friendlyName's letters come as single Latin-1 bytes.</summary>
     Function Openssl(argumentos As String) As String
-        Using proceso As Process = Process.Start(New ProcessStartInfo("openssl", argumentos) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Using proceso As Process = Process.Start(New ProcessStartInfo("openssl", argumentos) With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = System.Text.Encoding.GetEncoding("iso-8859-1")})
             Dim salida As String = proceso.StandardOutput.ReadToEnd()
             proceso.WaitForExit()
             Return salida
