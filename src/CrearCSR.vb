@@ -134,14 +134,12 @@ Public Class CrearCSR
         'se escribe el contenido en la variable "total"
         Dim tokens As String() = total.Split(","c)
         Dim buscar As Integer
-        Dim cncert As String
         Dim token As String = ""
         For Each token In tokens
             buscar = InStr(token, "CN=", CompareMethod.Binary) Or InStr(token, "CN =", CompareMethod.Binary)
             If buscar <> 0 Then
                 Dim tknCN As String() = token.Split("="c)
-                cncert = tknCN(1).Trim()
-                FriendlyName = cncert
+                FriendlyName = tknCN(1).Trim()
             End If
         Next
 
