@@ -211,20 +211,18 @@ Public Class CrearCSR
                 Exit Sub
             End Try
 
-            Dim archivofin As String
             'Lo guarda en PFX. No valida la ruta donde lo va a guardar
             Dim nombrep12 As String = "Certificado.pfx"
-            Dim rutaenDoc = txtGuardarEn.Text & IO.Path.DirectorySeparatorChar & nombrep12
+            Dim archivofin As String = txtGuardarEn.Text & IO.Path.DirectorySeparatorChar & nombrep12
             ' Deleting first means the check after the export reflects only this run.
-            If File.Exists(rutaenDoc) Then
-                File.Delete(rutaenDoc)
+            If File.Exists(archivofin) Then
+                File.Delete(archivofin)
             End If
-            archivofin = txtGuardarEn.Text & IO.Path.DirectorySeparatorChar & nombrep12
 
             Dim comandopfx As String
             ' FriendlyName is set only by btnAbrirPEM, so it is empty when no PEM was chosen
             ' there. A blank txtClavePEM exports with an empty password.
-            comandopfx = "pkcs12 -export -in " & Chr(34) & fic & Chr(34) & " -inkey " & Chr(34) & txtRutaKey.Text & Chr(34) & " -name " & Chr(34) & FriendlyName & Chr(34) & " -out " & Chr(34) & rutaenDoc & Chr(34) & " -password " & Chr(34) & "pass:" & txtClavePEM.Text & Chr(34)
+            comandopfx = "pkcs12 -export -in " & Chr(34) & fic & Chr(34) & " -inkey " & Chr(34) & txtRutaKey.Text & Chr(34) & " -name " & Chr(34) & FriendlyName & Chr(34) & " -out " & Chr(34) & archivofin & Chr(34) & " -password " & Chr(34) & "pass:" & txtClavePEM.Text & Chr(34)
 
             Try
                 ' No OPENSSL_CONF is set for the export. The check below runs once openssl has exited.
